@@ -153,6 +153,13 @@ Public Class Form1
                 End If
             End If
         End If
+        StartForm()
+    End Sub
+
+    ''' <summary>
+    ''' The start that follows the pass code check: settings, ports, the MOT file and the image fields.
+    ''' </summary>
+    Private Sub StartForm()
         Dim i As Integer
         '-----------------------------------
         ReDim chkBlock(9)
@@ -471,6 +478,20 @@ FAILED:
         ' zeros.
         txtCS2.Text = Hex(cpu.GetCS(Val("&H" + txtCS0.Text), Val("&H" + txtCS1.Text)))
 
+    End Sub
+
+    Private Sub btnOpenMOT_Click(sender As Object, e As EventArgs) Handles btnOpenMOT.Click
+        ' As at the start, a file that OpenBinFile takes enables btnFlash, and a bad one clears the
+        ' path and disables it.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            If cpu.OpenBinFile(OpenFileDialog1.FileName) Then
+                txtMOT.Text = OpenFileDialog1.FileName
+                btnFlash.Enabled = True
+            Else
+                btnFlash.Enabled = False
+                txtMOT.Text = ""
+            End If
+        End If
     End Sub
 
 
