@@ -40,9 +40,11 @@ Module sio
     Private Function ReadLine(deadline As Date) As String
         Dim line As String = ""
         Dim c As Char
+        Dim wait As Integer
         Do
-            port.ReadTimeout = CInt((deadline - Now).TotalMilliseconds)
-            If port.ReadTimeout <= 0 Then Throw New TimeoutException()
+            wait = CInt((deadline - Now).TotalMilliseconds)
+            If wait <= 0 Then Throw New TimeoutException()
+            port.ReadTimeout = wait
             c = ChrW(port.ReadChar())
             If c <> vbCr AndAlso c <> vbLf Then
                 line = line & c

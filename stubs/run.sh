@@ -17,7 +17,11 @@ mkdir -p stubs/bin
 gcc -shared -fPIC -o stubs/bin/libptyioctl.so stubs/ptyioctl.c -ldl
 export LD_PRELOAD=$PWD/stubs/bin/libptyioctl.so
 if [ "${1:-}" = test ]; then
-  exec timeout 900 xvfb-run -a dotnet test tests
+  # A test stopped by a message box is reported after a minute; its serial lines are ended here.
+  rc=0
+  xvfb-run -a dotnet test tests --blame-hang-timeout 60s || rc=$?
+  pkill -f "$PWD/tests/bin/" || true
+  exit $rc
 fi
 dotnet build src
 dotnet build stubs/Device

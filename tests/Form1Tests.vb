@@ -1,5 +1,3 @@
-Imports TP2D_Flash_win7
-
 Public Class Form1Tests
     Shared Sub Connect(f As Form1, port As String)
         f.cmbCom.Items.Add(port)
@@ -27,7 +25,7 @@ Public Class Form1Tests
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                t.Stop()
-                               Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                               Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
                                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(f.OpenFileDialog1), ComboBox).Text = mot
                                GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(f.OpenFileDialog1, {Nothing, EventArgs.Empty})
                            End Sub

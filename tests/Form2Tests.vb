@@ -1,5 +1,3 @@
-Imports TP2D_Flash_win7
-
 Public Class Form2Tests
     <Fact>
     Public Sub PassCodeIsRefused()

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Module Helpers
@@ -65,7 +63,7 @@ Class DeviceLine
     Implements IDisposable
     Public Port As String
     Public Commands As New List(Of String)
-    Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Dim dir As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, IO.Path.GetRandomFileName())
     Dim socat, device As Process
 
     Sub New(model As String, version As String, dsp As String)

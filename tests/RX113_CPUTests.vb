@@ -1,5 +1,3 @@
-Imports TP2D_Flash_win7
-
 Public Class RX113_CPUTests
     <Fact>
     Public Sub DataRecordsWriteAtTheirLow20Bits()
