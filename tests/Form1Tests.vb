@@ -32,7 +32,7 @@ Public Class Form1Tests
         Run(f, "btnOpenMOT_Click")
         Assert.Equal(mot, f.txtMOT.Text)
         Assert.True(f.btnFlash.Enabled)
-        Assert.Equal(AscW("D"c), CType(Field(f, "cpu"), RX113_CPU).ReadMemory(&HFFF00))
+        Assert.Equal(AscW("D"c), CType(GetType(Form1).GetField("cpu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), RX113_CPU).ReadMemory(&HFFF00))
     End Sub
 
     <Fact>

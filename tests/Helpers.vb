@@ -13,17 +13,12 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Calls a private method, or with no arguments a handler, as its control would.
+    ''' Calls a private method, a handler as its control would.
     ''' </summary>
-    Function Run(target As Object, name As String, ParamArray args() As Object) As Object
-        Dim m As MethodInfo = target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If args.Length = 0 AndAlso m.GetParameters.Length = 2 Then args = {Nothing, EventArgs.Empty}
-        Return m.Invoke(target, args)
-    End Function
-
-    Function Field(target As Object, name As String) As Object
-        Return target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
-    End Function
+    Sub Run(target As Object, name As String)
+        Dim m As MethodInfo = target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic)
+        m.Invoke(target, If(m.GetParameters.Length = 2, {Nothing, EventArgs.Empty}, Nothing))
+    End Sub
 
     ''' <summary>
     ''' One S-record line of the given type, with its count and checksum.
