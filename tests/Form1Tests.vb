@@ -81,7 +81,7 @@ Public Class Form1Tests
             Run(f, "btnCSM_Click")
             Assert.Equal("SN0042", f.txtSer.Text)
             Assert.Equal("CSM7", f.txtCSM.Text)
-            Assert.Equal({"AL~SER", "AL~SERSN0042", "AL~CSMCSM7", "AL~SER", "AL~CSM"}, line.Commands.ToArray)
+            Assert.Equal({"AL~SER", "AL~SERSN0042", "AL~CSMCSM7", "AL~SER", "AL~CSM"}, line.Sent())
         End Using
     End Sub
 
@@ -128,7 +128,7 @@ Public Class Form1Tests
             Assert.Equal("Flash OK", f.txtFlash.Text)
             Run(f, "btnVer_Click")
             Assert.Equal("1.20", f.txtVer.Text)
-            Assert.Equal({"AL~ERASEE0000EFFFF", "AL~ERASED0000DFFFF"}, line.Commands.Where(Function(c) c.Contains("ERASE")).ToArray)
+            Assert.Equal({"AL~ERASEE0000EFFFF", "AL~ERASED0000DFFFF"}, line.Sent().Where(Function(c) c.Contains("ERASE")).ToArray)
         End Using
     End Sub
 End Class

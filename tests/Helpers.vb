@@ -52,12 +52,12 @@ End Module
 
 ''' <summary>
 ''' A serial line to the device stand-in: a socat pair of pseudo-terminals, the program's end at
-''' Port, and stubs/Device at the other, whose printed command lines gather in Commands.
+''' Port, and stubs/Device at the other, whose printed command lines Sent returns.
 ''' </summary>
 Class DeviceLine
     Implements IDisposable
     Public Port As String
-    Public Commands As New List(Of String)
+    Dim Commands As New List(Of String)
     Dim dir As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, IO.Path.GetRandomFileName())
     Dim socat, device As Process
 
@@ -84,6 +84,21 @@ Class DeviceLine
         Loop
         Commands.Clear()
     End Sub
+
+    ''' <summary>
+    ''' The command lines that the device has printed since the last call, once it prints no more.
+    ''' </summary>
+    Function Sent() As String()
+        Dim count As Integer = -1
+        Do Until count = Commands.Count
+            count = Commands.Count
+            Threading.Thread.Sleep(200)
+        Loop
+        SyncLock Commands
+            Sent = Commands.ToArray
+            Commands.Clear()
+        End SyncLock
+    End Function
 
     Sub Dispose() Implements IDisposable.Dispose
         TP2D_Flash_win7.sio.SioClose()

@@ -36,9 +36,8 @@ Public Class RX113_CPUTests
             sio.SioSendData("++++", 200)
             sio.ECHO = False
             Dim erased = Function(auto As Boolean)
-                             line.Commands.Clear()
                              Assert.True(cpu.FlashMacro(auto, txt, bar))
-                             Return String.Join(" ", line.Commands.Where(Function(c) c.Contains("ERASE")).Select(Function(c) c.Substring(8, 1)))
+                             Return String.Join(" ", line.Sent().Where(Function(c) c.Contains("ERASE")).Select(Function(c) c.Substring(8, 1)))
                          End Function
             ' Auto takes the blocks with data inside the top 384 KB, block 0 with the OS and not
             ' block 1 when the font is skipped; Manual takes the chosen blocks.
