@@ -208,16 +208,7 @@ Public Class Form1
         sio.NO_CR = chkNoCr.Checked
 
         txtMOT.Text = My.Settings.mot
-        If txtMOT.Text <> "" Then
-            ' The extra parentheses pass a copy, so OpenBinFile cannot change txtMOT.Text through
-            ' a ByRef parameter. On failure the path is cleared and btnFlash stays disabled.
-            If cpu.OpenBinFile((txtMOT.Text)) Then
-                btnFlash.Enabled = True
-            Else
-                btnFlash.Enabled = False
-                txtMOT.Text = ""
-            End If
-        End If
+        OpenMot()
 
         ' The designer starts with Manual checked, so this raises rdoAuto_CheckedChanged, which
         ' hides the block boxes and size buttons.
@@ -480,17 +471,26 @@ FAILED:
 
     End Sub
 
-    Private Sub btnOpenMOT_Click(sender As Object, e As EventArgs) Handles btnOpenMOT.Click
-        ' As at the start, a file that OpenBinFile takes enables btnFlash, and a bad one clears the
-        ' path and disables it.
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            If cpu.OpenBinFile(OpenFileDialog1.FileName) Then
-                txtMOT.Text = OpenFileDialog1.FileName
+    ''' <summary>
+    ''' Reads the MOT file named in txtMOT into the image, at the start and from "mot file".
+    ''' </summary>
+    Private Sub OpenMot()
+        If txtMOT.Text <> "" Then
+            ' The extra parentheses pass a copy, so OpenBinFile cannot change txtMOT.Text through
+            ' a ByRef parameter. On failure the path is cleared and btnFlash stays disabled.
+            If cpu.OpenBinFile((txtMOT.Text)) Then
                 btnFlash.Enabled = True
             Else
                 btnFlash.Enabled = False
                 txtMOT.Text = ""
             End If
+        End If
+    End Sub
+
+    Private Sub btnOpenMOT_Click(sender As Object, e As EventArgs) Handles btnOpenMOT.Click
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            txtMOT.Text = OpenFileDialog1.FileName
+            OpenMot()
         End If
     End Sub
 
