@@ -3,7 +3,7 @@ Public Class Form1
     Dim pwbox As New Form2
     Dim strRx As String
     Dim cpu As New RX113_CPU
-    Dim intHideSubVersion As Integer = 0
+    Dim intHideSubVersion As Integer = 1
     Dim chkBlock() As CheckBox
 
     ''' <summary>

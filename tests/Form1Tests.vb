@@ -6,7 +6,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartLoadsTheSavedMotFile()
-        Dim f As Form1 = StartForm(MotFile(&HFFF00, "DEV01", &HDFFC0, "1.20", &HDFFA0, "2.00", &HDFF00, "a comment", &HDFFD0, "boot1"))
+        Dim f As Form1 = StartForm(MotFile(&HFFF00, "DEV01", &HDFFC0, "1.20 - 005", &HDFFA0, "2.00", &HDFF00, "a comment", &HDFFD0, "boot1"))
+        ' The sub-version suffix is hidden unless Control and Shift are held at load.
         Assert.Equal({"DEV01", "1.20", "2.00", "a comment", "boot1"}, {f.txtMOTmodel.Text, f.txtMOTver.Text, f.txtMotDspVer.Text, f.txtMOTcommentLong.Text, f.txtMOTcomment.Text})
         Assert.Equal("DEV01 (1.20) boot1", f.Text)
         Assert.True(f.btnFlash.Enabled)
@@ -51,7 +52,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub VersionReadsTheDevice()
         Dim f As Form1 = StartForm()
-        Using line As New DeviceLine("DEV01", "0.90", "2.00")
+        Using line As New DeviceLine("DEV01", "0.90-001", "2.00")
             Connect(f, line.Port)
             Run(f, "btnVer_Click")
             Assert.Equal("0.90", f.txtVer.Text)
