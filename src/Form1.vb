@@ -476,9 +476,8 @@ FAILED:
     ''' </summary>
     Private Sub OpenMot()
         If txtMOT.Text <> "" Then
-            ' The extra parentheses pass a copy, so OpenBinFile cannot change txtMOT.Text through
-            ' a ByRef parameter. On failure the path is cleared and btnFlash stays disabled.
-            If cpu.OpenBinFile((txtMOT.Text)) Then
+            ' On failure the path is cleared and btnFlash stays disabled.
+            If cpu.OpenBinFile(txtMOT.Text) Then
                 btnFlash.Enabled = True
             Else
                 btnFlash.Enabled = False
