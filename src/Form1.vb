@@ -418,7 +418,6 @@ FAILED:
     End Sub
 
     Private Sub btnVer_Click(sender As Object, e As EventArgs) Handles btnVer.Click
-        Dim i As Integer
         'Send
         SetControl(False)
         txtVer.Text = ""
